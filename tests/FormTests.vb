@@ -51,23 +51,17 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub Send_DeliversNameAndText_AndClearsTheBox()
+    Public Sub Send_DeliversNameAndText_AndClearsTheBoxOnlyWhileClearIsChecked()
         Press(form.Controls("btnStartMessenger"))
         form.Controls("txtName").Text = "pc1"
         form.Controls("txtInput").Text = "hello there"
         Press(form.Controls("btnSend"))
-        Assert.Equal({"pc1: hello there"}, Received())
         Assert.Equal("", form.Controls("txtInput").Text)
-    End Sub
-
-    <Fact>
-    Public Sub Enter_WithClearUnchecked_SendsAndKeepsTheText()
-        Press(form.Controls("btnStartMessenger"))
         CType(form.Controls("chkClear"), CheckBox).Checked = False
         form.Controls("txtInput").Text = "keep me"
-        Press(form.AcceptButton)
-        Assert.Equal({"*: keep me"}, Received())
+        Press(form.AcceptButton) ' Enter
         Assert.Equal("keep me", form.Controls("txtInput").Text)
+        Assert.Equal({"pc1: hello there", "pc1: keep me"}, Received())
     End Sub
 
     <Fact>

@@ -26,7 +26,7 @@ Module Net
             End If
             File.Delete(running)
             Console.WriteLine("The Messenger service was stopped successfully.")
-        ElseIf args.Length >= 2 AndAlso command.StartsWith("send ") Then
+        ElseIf args.Length >= 2 AndAlso args(0).ToLowerInvariant() = "send" Then
             If Not File.Exists(running) Then
                 Console.WriteLine("The Messenger service is not started: nothing was sent.")
                 Return 2
